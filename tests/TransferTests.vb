@@ -1,4 +1,12 @@
 Public Class TransferTests
+    ''' <summary>The Własne tab with its port closed, as at the start.</summary>
+    Private Sub AssertWlasneClosed(main As Form1)
+        Assert.False(main.SerialPort1.IsOpen)
+        Assert.Equal(0, main.ProgressBar1.Value)
+        Assert.True(main.b_wlasne_openport.Enabled)
+        Assert.False(main.b_wlasne_wyslij.Enabled)
+    End Sub
+
     <Fact>
     Sub Specyfikacja_ShowsTheSettingsOfEachController()
         Using main = Shown()
@@ -84,10 +92,7 @@ Public Class TransferTests
             Assert.Equal("N10 G01 X15", Receive(11))
 
             main.b_wlasne_closeport.PerformClick()
-            Assert.False(main.SerialPort1.IsOpen)
-            Assert.Equal(0, main.ProgressBar1.Value)
-            Assert.True(main.b_wlasne_openport.Enabled)
-            Assert.False(main.b_wlasne_wyslij.Enabled)
+            AssertWlasneClosed(main)
         End Using
     End Sub
 
@@ -99,10 +104,7 @@ Public Class TransferTests
             main.cb_wlasne_comBaud.Text = "szybko"
             Dim texts = Messages(Sub() main.b_wlasne_openport.PerformClick())
             Assert.Contains("InvalidCastException", Assert.Single(texts))
-            Assert.False(main.SerialPort1.IsOpen)
-            Assert.Equal(0, main.ProgressBar1.Value)
-            Assert.True(main.b_wlasne_openport.Enabled)
-            Assert.False(main.b_wlasne_wyslij.Enabled)
+            AssertWlasneClosed(main)
         End Using
     End Sub
 End Class
