@@ -204,7 +204,7 @@ Public Class Form1
         End If
 
 
-        ' Only indexes 0 to 2 send; any other preset matches no case and nothing is sent.
+        ' Presets 2 to 6 share one case, as their settings are the same.
         Select Case (select1)
             ' Each case hard-codes the line settings, and cb_port_wyslij.Text is the only user
             ' input.
@@ -260,13 +260,13 @@ Public Class Form1
                     MsgBox(ex.ToString)
                     MsgBox("Wybierz Port")
                 End Try
-            Case 2
+            Case 2 To 6
                 Try
                     SerialPort1.PortName = cb_port_wyslij.Text
-                    SerialPort1.BaudRate = 9600
+                    SerialPort1.BaudRate = 4800
                     SerialPort1.DataBits = 7
-                    SerialPort1.StopBits = StopBits.Two
-                    SerialPort1.Parity = Parity.Even
+                    SerialPort1.StopBits = StopBits.One
+                    SerialPort1.Parity = Parity.None
                     SerialPort1.Open()
                     'Wysylanie
 
@@ -300,7 +300,7 @@ Public Class Form1
         End If
 
 
-        ' Unlike sending, all seven preset indexes are handled here.
+        ' Each of the seven preset indexes has its own case here.
         Select Case (select1)
 
             Case 0
@@ -342,10 +342,10 @@ Public Class Form1
             Case 2
                 Try
                     SerialPort1.PortName = cb_port_wyslij.Text
-                    SerialPort1.BaudRate = 9600
+                    SerialPort1.BaudRate = 4800
                     SerialPort1.DataBits = 7
-                    SerialPort1.StopBits = StopBits.Two
-                    SerialPort1.Parity = Parity.Even
+                    SerialPort1.StopBits = StopBits.One
+                    SerialPort1.Parity = Parity.None
                     SerialPort1.Open()
                     Button3.Visible = True
                     b_pobierz.Visible = False
@@ -357,10 +357,10 @@ Public Class Form1
             Case 3
                 Try
                     SerialPort1.PortName = cb_port_wyslij.Text
-                    SerialPort1.BaudRate = 9600
+                    SerialPort1.BaudRate = 4800
                     SerialPort1.DataBits = 7
-                    SerialPort1.StopBits = StopBits.Two
-                    SerialPort1.Parity = Parity.Even
+                    SerialPort1.StopBits = StopBits.One
+                    SerialPort1.Parity = Parity.None
                     SerialPort1.Open()
                     Button3.Visible = True
                     b_pobierz.Visible = False
@@ -373,10 +373,10 @@ Public Class Form1
             Case 4
                 Try
                     SerialPort1.PortName = cb_port_wyslij.Text
-                    SerialPort1.BaudRate = 9600
+                    SerialPort1.BaudRate = 4800
                     SerialPort1.DataBits = 7
-                    SerialPort1.StopBits = StopBits.Two
-                    SerialPort1.Parity = Parity.Even
+                    SerialPort1.StopBits = StopBits.One
+                    SerialPort1.Parity = Parity.None
                     SerialPort1.Open()
                     Button3.Visible = True
                     b_pobierz.Visible = False
@@ -389,10 +389,10 @@ Public Class Form1
             Case 5
                 Try
                     SerialPort1.PortName = cb_port_wyslij.Text
-                    SerialPort1.BaudRate = 9600
+                    SerialPort1.BaudRate = 4800
                     SerialPort1.DataBits = 7
-                    SerialPort1.StopBits = StopBits.Two
-                    SerialPort1.Parity = Parity.Even
+                    SerialPort1.StopBits = StopBits.One
+                    SerialPort1.Parity = Parity.None
                     SerialPort1.Open()
                     Button3.Visible = True
                     b_pobierz.Visible = False
@@ -404,10 +404,10 @@ Public Class Form1
             Case 6
                 Try
                     SerialPort1.PortName = cb_port_wyslij.Text
-                    SerialPort1.BaudRate = 9600
+                    SerialPort1.BaudRate = 4800
                     SerialPort1.DataBits = 7
-                    SerialPort1.StopBits = StopBits.Two
-                    SerialPort1.Parity = Parity.Even
+                    SerialPort1.StopBits = StopBits.One
+                    SerialPort1.Parity = Parity.None
                     SerialPort1.Open()
                     Button3.Visible = True
                     b_pobierz.Visible = False
