@@ -223,12 +223,14 @@ Public Class Form1
                     Dim data_out As String
                     data_out = rtb_edytor.Text
 
-                    ' If Write throws, the Close below is skipped and the port stays open.
-                    SerialPort1.Write(data_out)
+                    ' Finally closes the port even when Write throws.
+                    Try
+                        SerialPort1.Write(data_out)
+                        'Wysyłanie!
 
-                    'Wysyłanie!
-
-                    SerialPort1.Close()
+                    Finally
+                        SerialPort1.Close()
+                    End Try
 
                 Catch ex As Exception
                     MsgBox(ex.ToString)
@@ -250,11 +252,13 @@ Public Class Form1
                     Dim data_out As String
                     data_out = rtb_edytor.Text
 
-                    SerialPort1.Write(data_out)
-                    'Wysyłanie!
+                    Try
+                        SerialPort1.Write(data_out)
+                        'Wysyłanie!
 
-
-                    SerialPort1.Close()
+                    Finally
+                        SerialPort1.Close()
+                    End Try
 
                 Catch ex As Exception
                     MsgBox(ex.ToString)
@@ -273,11 +277,13 @@ Public Class Form1
                     Dim data_out As String
                     data_out = rtb_edytor.Text
 
-                    SerialPort1.Write(data_out)
-                    'Wysyłanie!
+                    Try
+                        SerialPort1.Write(data_out)
+                        'Wysyłanie!
 
-
-                    SerialPort1.Close()
+                    Finally
+                        SerialPort1.Close()
+                    End Try
 
                 Catch ex As Exception
                     MsgBox(ex.ToString)
