@@ -3,8 +3,8 @@ Imports System.Text.RegularExpressions
 
 Public Class Form1
     ''' <summary>
-    ''' Holds the last chunk read in SerialPort1_DataReceived; it is written on the port thread and
-    ''' read on the UI thread.
+    ''' Holds the last chunk read in SerialPort1_DataReceived, on the port thread, until it is
+    ''' handed to pokazdane.
     ''' </summary>
     Dim odebrana_wiadomosc As String
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles Me.Load
@@ -431,18 +431,18 @@ Public Class Form1
 
         odebrana_wiadomosc = SerialPort1.ReadExisting()
         ' DataReceived runs on a port worker thread, so the append is marshalled to the UI thread.
-        ' Invoke waits until pokazdane finishes, and the chunk travels through odebrana_wiadomosc,
-        ' not through the "My Data" argument.
-        Me.Invoke(New Action(Of String)(AddressOf pokazdane), New Object() {"My Data"})
+        ' BeginInvoke does not wait for it, so Close on the UI thread, which waits for this handler,
+        ' cannot deadlock; the chunk travels as the argument, so a later chunk cannot replace it.
+        Me.BeginInvoke(New Action(Of String)(AddressOf pokazdane), New Object() {odebrana_wiadomosc})
 
 
     End Sub
 
     Public Sub pokazdane(ByVal data As String)
 
-        ' The data parameter is ignored and the last chunk is appended. A program arriving in
-        ' several pieces therefore builds up in order, after any text already in the editor.
-        rtb_edytor.Text += odebrana_wiadomosc.ToString()
+        ' Each chunk is appended as it came. A program arriving in several pieces therefore builds
+        ' up in order, after any text already in the editor.
+        rtb_edytor.Text += data
 
     End Sub
 

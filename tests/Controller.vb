@@ -37,7 +37,9 @@ Module Controller
     End Sub
 
     ''' <summary>What the framework does on Windows once count bytes have come in, and Mono never
-    ''' does: raise DataReceived for SerialData.Chars on a worker thread.</summary>
+    ''' does: raise DataReceived for SerialData.Chars on a worker thread. Meanwhile the UI thread
+    ''' waits for the handler without pumping messages, as Close does there when the download is
+    ''' stopped as data comes in; then it runs what the handler left for it.</summary>
     Sub RaiseDataReceived(port As SerialPort, count As Integer)
         Dim deadline = DateTime.Now.AddSeconds(5)
         While port.BytesToRead < count AndAlso DateTime.Now < deadline
@@ -46,10 +48,8 @@ Module Controller
         Dim hidden = BindingFlags.NonPublic Or BindingFlags.Instance
         Dim args = Activator.CreateInstance(GetType(SerialDataReceivedEventArgs), hidden, Nothing, New Object() {SerialData.Chars}, Nothing)
         Dim raising = Task.Run(Sub() GetType(SerialPort).GetMethod("OnDataReceived", hidden, Nothing, {args.GetType()}, Nothing).Invoke(port, {args}))
-        While Not raising.IsCompleted
-            Application.DoEvents()
-        End While
-        raising.Wait()
+        If Not raising.Wait(5000) Then Throw New Xunit.Sdk.XunitException("DataReceived waits for the UI thread.")
+        Application.DoEvents()
     End Sub
 
     Function Settings(port As SerialPort) As String
