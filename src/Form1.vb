@@ -476,7 +476,7 @@ Public Class Form1
     End Sub
 
     Private Sub b_copy_Click(sender As Object, e As EventArgs) Handles b_copy.Click
-        ' Clipboard.SetText rejects an empty string, so this call needs text in the editor.
-        Clipboard.SetText(rtb_edytor.Text)
+        ' Clipboard.SetText rejects an empty string, so an empty editor copies nothing.
+        If rtb_edytor.Text <> "" Then Clipboard.SetText(rtb_edytor.Text)
     End Sub
 End Class

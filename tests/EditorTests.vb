@@ -38,10 +38,14 @@ Public Class EditorTests
     End Sub
 
     <Fact>
-    Sub Kopiuj_PutsTheEditorTextOnTheClipboard()
+    Sub Kopiuj_PutsTheEditorTextOnTheClipboard_AndNothingWhenItIsEmpty()
         Using main = Shown()
             Clipboard.SetText("poprzedni tekst")
             main.rtb_edytor.Text = "N10 G01 X15"
+            main.b_copy.PerformClick()
+            Assert.Equal("N10 G01 X15", Clipboard.GetText())
+
+            main.rtb_edytor.Text = ""
             main.b_copy.PerformClick()
             Assert.Equal("N10 G01 X15", Clipboard.GetText())
         End Using
