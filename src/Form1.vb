@@ -46,7 +46,7 @@ Public Class Form1
         End If
     End Sub
     'Informacje o Specyfikacji Sterowania
-    Private Sub ComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cb_specyfikacja.SelectedIndexChanged
+    Private Sub cb_specyfikacja_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cb_specyfikacja.SelectedIndexChanged
         ' Indexes must follow the item order of cb_specyfikacja. An index with no case, such as
         ' -1, leaves the text unchanged.
         Select Case cb_specyfikacja.SelectedIndex
@@ -117,7 +117,7 @@ Public Class Form1
         End Select
     End Sub
 
-    Private Sub Button7_Click(sender As Object, e As EventArgs) Handles b_wlasne_openport.Click
+    Private Sub b_wlasne_openport_Click(sender As Object, e As EventArgs) Handles b_wlasne_openport.Click
 
 
         Try
@@ -169,7 +169,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub Button8_Click(sender As Object, e As EventArgs) Handles b_wlasne_closeport.Click
+    Private Sub b_wlasne_closeport_Click(sender As Object, e As EventArgs) Handles b_wlasne_closeport.Click
 
         ' Nothing happens when the port is already closed, so a second click changes nothing.
         If SerialPort1.IsOpen Then
@@ -182,7 +182,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub Button5_Click(sender As Object, e As EventArgs) Handles b_wlasne_wyslij.Click
+    Private Sub b_wlasne_wyslij_Click(sender As Object, e As EventArgs) Handles b_wlasne_wyslij.Click
 
         Dim data As String = rtb_edytor.Text
         ' Write encodes with the port's Encoding, ASCII unless changed, so characters outside
@@ -463,7 +463,7 @@ Public Class Form1
     End Sub
 
 
-    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles b_clear.Click
+    Private Sub b_clear_Click(sender As Object, e As EventArgs) Handles b_clear.Click
         rtb_edytor.Text = ""
     End Sub
 
