@@ -25,8 +25,8 @@ Partial Class Form1
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Form1))
         Me.rtb_edytor = New System.Windows.Forms.RichTextBox()
-        Me.Button1 = New System.Windows.Forms.Button()
-        Me.Button2 = New System.Windows.Forms.Button()
+        Me.b_wczytaj = New System.Windows.Forms.Button()
+        Me.b_zapisz = New System.Windows.Forms.Button()
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip()
         Me.ProgramToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.KonfiguracjaKablaToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -35,7 +35,7 @@ Partial Class Form1
         Me.ZamknijToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.TabControl1 = New System.Windows.Forms.TabControl()
         Me.TabPage1 = New System.Windows.Forms.TabPage()
-        Me.Button3 = New System.Windows.Forms.Button()
+        Me.b_zakoncz_pobieranie = New System.Windows.Forms.Button()
         Me.b_pobierz = New System.Windows.Forms.Button()
         Me.Label10 = New System.Windows.Forms.Label()
         Me.cb_port_wyslij = New System.Windows.Forms.ComboBox()
@@ -85,29 +85,29 @@ Partial Class Form1
         Me.rtb_edytor.TabIndex = 0
         Me.rtb_edytor.Text = ""
         '
-        'Button1
+        'b_wczytaj
         '
-        Me.Button1.BackColor = System.Drawing.Color.PaleGreen
-        Me.Button1.Dock = System.Windows.Forms.DockStyle.Bottom
-        Me.Button1.Location = New System.Drawing.Point(0, 267)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(93, 42)
-        Me.Button1.TabIndex = 1
-        Me.Button1.Text = "Wczytaj"
-        Me.ToolTip1.SetToolTip(Me.Button1, "Wczytuje plik do edytora")
-        Me.Button1.UseVisualStyleBackColor = False
+        Me.b_wczytaj.BackColor = System.Drawing.Color.PaleGreen
+        Me.b_wczytaj.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.b_wczytaj.Location = New System.Drawing.Point(0, 267)
+        Me.b_wczytaj.Name = "b_wczytaj"
+        Me.b_wczytaj.Size = New System.Drawing.Size(93, 42)
+        Me.b_wczytaj.TabIndex = 1
+        Me.b_wczytaj.Text = "Wczytaj"
+        Me.ToolTip1.SetToolTip(Me.b_wczytaj, "Wczytuje plik do edytora")
+        Me.b_wczytaj.UseVisualStyleBackColor = False
         '
-        'Button2
+        'b_zapisz
         '
-        Me.Button2.BackColor = System.Drawing.Color.LightSalmon
-        Me.Button2.Dock = System.Windows.Forms.DockStyle.Bottom
-        Me.Button2.Location = New System.Drawing.Point(0, 309)
-        Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(93, 42)
-        Me.Button2.TabIndex = 2
-        Me.Button2.Text = "Zapisz"
-        Me.ToolTip1.SetToolTip(Me.Button2, "Zapisuję zawartość edytora do pliku")
-        Me.Button2.UseVisualStyleBackColor = False
+        Me.b_zapisz.BackColor = System.Drawing.Color.LightSalmon
+        Me.b_zapisz.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.b_zapisz.Location = New System.Drawing.Point(0, 309)
+        Me.b_zapisz.Name = "b_zapisz"
+        Me.b_zapisz.Size = New System.Drawing.Size(93, 42)
+        Me.b_zapisz.TabIndex = 2
+        Me.b_zapisz.Text = "Zapisz"
+        Me.ToolTip1.SetToolTip(Me.b_zapisz, "Zapisuję zawartość edytora do pliku")
+        Me.b_zapisz.UseVisualStyleBackColor = False
         '
         'MenuStrip1
         '
@@ -161,7 +161,7 @@ Partial Class Form1
         '
         'TabPage1
         '
-        Me.TabPage1.Controls.Add(Me.Button3)
+        Me.TabPage1.Controls.Add(Me.b_zakoncz_pobieranie)
         Me.TabPage1.Controls.Add(Me.b_pobierz)
         Me.TabPage1.Controls.Add(Me.Label10)
         Me.TabPage1.Controls.Add(Me.cb_port_wyslij)
@@ -178,14 +178,14 @@ Partial Class Form1
         Me.TabPage1.Text = "Wyślij/Pobierz"
         Me.TabPage1.UseVisualStyleBackColor = True
         '
-        'Button3
+        'b_zakoncz_pobieranie
         '
-        Me.Button3.Location = New System.Drawing.Point(221, 309)
-        Me.Button3.Name = "Button3"
-        Me.Button3.Size = New System.Drawing.Size(214, 42)
-        Me.Button3.TabIndex = 8
-        Me.Button3.Text = "Zakoncz Pobieranie"
-        Me.Button3.UseVisualStyleBackColor = True
+        Me.b_zakoncz_pobieranie.Location = New System.Drawing.Point(221, 309)
+        Me.b_zakoncz_pobieranie.Name = "b_zakoncz_pobieranie"
+        Me.b_zakoncz_pobieranie.Size = New System.Drawing.Size(214, 42)
+        Me.b_zakoncz_pobieranie.TabIndex = 8
+        Me.b_zakoncz_pobieranie.Text = "Zakoncz Pobieranie"
+        Me.b_zakoncz_pobieranie.UseVisualStyleBackColor = True
         '
         'b_pobierz
         '
@@ -456,8 +456,8 @@ Partial Class Form1
         Me.Panel2.Controls.Add(Me.b_copy)
         Me.Panel2.Controls.Add(Me.b_format)
         Me.Panel2.Controls.Add(Me.b_clear)
-        Me.Panel2.Controls.Add(Me.Button1)
-        Me.Panel2.Controls.Add(Me.Button2)
+        Me.Panel2.Controls.Add(Me.b_wczytaj)
+        Me.Panel2.Controls.Add(Me.b_zapisz)
         Me.Panel2.Location = New System.Drawing.Point(792, 56)
         Me.Panel2.Name = "Panel2"
         Me.Panel2.Size = New System.Drawing.Size(93, 351)
@@ -517,8 +517,8 @@ Partial Class Form1
     End Sub
 
     Friend WithEvents rtb_edytor As RichTextBox
-    Friend WithEvents Button1 As Button
-    Friend WithEvents Button2 As Button
+    Friend WithEvents b_wczytaj As Button
+    Friend WithEvents b_zapisz As Button
     Friend WithEvents MenuStrip1 As MenuStrip
     Friend WithEvents ProgramToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents AutorToolStripMenuItem As ToolStripMenuItem
@@ -555,7 +555,7 @@ Partial Class Form1
     Friend WithEvents KonfiguracjaKablaToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents b_pobierz As Button
     Friend WithEvents ToolTip1 As ToolTip
-    Friend WithEvents Button3 As Button
+    Friend WithEvents b_zakoncz_pobieranie As Button
     Friend WithEvents RichTextBox1 As RichTextBox
     Friend WithEvents b_clear As Button
     Friend WithEvents Label2 As Label

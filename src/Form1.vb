@@ -18,7 +18,7 @@ Public Class Form1
         cb_wlasne_comportname.Items.AddRange(portnames)
         ' Hidden at start because it covers b_pobierz at the same spot; it is shown only while a
         ' download holds the port open.
-        Button3.Visible = False
+        b_zakoncz_pobieranie.Visible = False
     End Sub
 
     Private Sub ZamknijToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ZamknijToolStripMenuItem.Click
@@ -30,13 +30,13 @@ Public Class Form1
     End Sub
 
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+    Private Sub b_wczytaj_Click(sender As Object, e As EventArgs) Handles b_wczytaj.Click
         If (OpenFileDialog1.ShowDialog() = DialogResult.OK) Then
             rtb_edytor.Text = My.Computer.FileSystem.ReadAllText(OpenFileDialog1.FileName)
         End If
     End Sub
 
-    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+    Private Sub b_zapisz_Click(sender As Object, e As EventArgs) Handles b_zapisz.Click
         ' Each pair is display text|pattern, and the last pattern "*" lists every file.
         SaveFileDialog1.Filter = "Pliki TXT|*.txt |SIEMENS MPF|*mpf |Pliki NC|*nc |Pliki GCODE|*gcode |FANUC|*"
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
@@ -318,11 +318,11 @@ Public Class Form1
                     SerialPort1.Parity = Parity.Even
 
                     ' The port is left open so DataReceived keeps appending to the editor until
-                    ' Button3 closes it.
+                    ' b_zakoncz_pobieranie closes it.
                     SerialPort1.Open()
-                    ' Button3 and b_pobierz share the same position, so swapping their visibility
+                    ' b_zakoncz_pobieranie and b_pobierz share the same position, so swapping their visibility
                     ' turns one slot into a start/stop toggle.
-                    Button3.Visible = True
+                    b_zakoncz_pobieranie.Visible = True
                     b_pobierz.Visible = False
 
                 Catch ex As Exception
@@ -338,7 +338,7 @@ Public Class Form1
                     SerialPort1.StopBits = StopBits.Two
                     SerialPort1.Parity = Parity.Even
                     SerialPort1.Open()
-                    Button3.Visible = True
+                    b_zakoncz_pobieranie.Visible = True
                     b_pobierz.Visible = False
 
                 Catch ex As Exception
@@ -353,7 +353,7 @@ Public Class Form1
                     SerialPort1.StopBits = StopBits.One
                     SerialPort1.Parity = Parity.None
                     SerialPort1.Open()
-                    Button3.Visible = True
+                    b_zakoncz_pobieranie.Visible = True
                     b_pobierz.Visible = False
                 Catch ex As Exception
                     MsgBox(ex.ToString)
@@ -368,7 +368,7 @@ Public Class Form1
                     SerialPort1.StopBits = StopBits.One
                     SerialPort1.Parity = Parity.None
                     SerialPort1.Open()
-                    Button3.Visible = True
+                    b_zakoncz_pobieranie.Visible = True
                     b_pobierz.Visible = False
                 Catch ex As Exception
                     MsgBox(ex.ToString)
@@ -384,7 +384,7 @@ Public Class Form1
                     SerialPort1.StopBits = StopBits.One
                     SerialPort1.Parity = Parity.None
                     SerialPort1.Open()
-                    Button3.Visible = True
+                    b_zakoncz_pobieranie.Visible = True
                     b_pobierz.Visible = False
 
                 Catch ex As Exception
@@ -400,7 +400,7 @@ Public Class Form1
                     SerialPort1.StopBits = StopBits.One
                     SerialPort1.Parity = Parity.None
                     SerialPort1.Open()
-                    Button3.Visible = True
+                    b_zakoncz_pobieranie.Visible = True
                     b_pobierz.Visible = False
 
                 Catch ex As Exception
@@ -415,7 +415,7 @@ Public Class Form1
                     SerialPort1.StopBits = StopBits.One
                     SerialPort1.Parity = Parity.None
                     SerialPort1.Open()
-                    Button3.Visible = True
+                    b_zakoncz_pobieranie.Visible = True
                     b_pobierz.Visible = False
                 Catch ex As Exception
                     MsgBox(ex.ToString)
@@ -446,10 +446,10 @@ Public Class Form1
 
     End Sub
 
-    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
+    Private Sub b_zakoncz_pobieranie_Click(sender As Object, e As EventArgs) Handles b_zakoncz_pobieranie.Click
         ' Closing the port stops DataReceived, so nothing more is appended.
         SerialPort1.Close()
-        Button3.Visible = False
+        b_zakoncz_pobieranie.Visible = False
         b_pobierz.Visible = True
 
     End Sub

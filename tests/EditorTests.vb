@@ -4,7 +4,7 @@ Public Class EditorTests
         Dim path = IO.Path.GetTempFileName()
         File.WriteAllText(path, "%" & vbLf & "N10 G00 X0" & vbLf)
         Using main = Shown()
-            Answering(Sub() main.Button1.PerformClick(), Sub(dialog) Choose(main.OpenFileDialog1, path))
+            Answering(Sub() main.b_wczytaj.PerformClick(), Sub(dialog) Choose(main.OpenFileDialog1, path))
             Assert.Equal("%" & vbLf & "N10 G00 X0" & vbLf, main.rtb_edytor.Text)
         End Using
     End Sub
@@ -16,7 +16,7 @@ Public Class EditorTests
         Using main = Shown()
             main.rtb_edytor.Text = "N10 G01 X5"
             ' Mono asks whether to replace the file; that message box is answered OK.
-            Answering(Sub() main.Button2.PerformClick(),
+            Answering(Sub() main.b_zapisz.PerformClick(),
                       Sub(window)
                           If window.GetType().Name = "DialogForm" Then
                               Choose(main.SaveFileDialog1, path)

@@ -13,7 +13,7 @@ Public Class MenuTests
                   ports = main.cb_port_wyslij.Items.Cast(Of String).ToArray()
                   custom = main.cb_wlasne_comportname.Items.Count
                   sendEnabled = main.b_wlasne_wyslij.Enabled
-                  stopVisible = main.Button3.Visible
+                  stopVisible = main.b_zakoncz_pobieranie.Visible
                   main.Close()
               End Sub)
         Assert.Equal("EASY DNC", title)

@@ -57,16 +57,16 @@ Public Class TransferTests
             main.b_pobierz.PerformClick()
             Assert.Equal("4800 7 Two Even", Settings(main.SerialPort1))
             Assert.True(main.SerialPort1.IsOpen)
-            Assert.True(main.Button3.Visible)
+            Assert.True(main.b_zakoncz_pobieranie.Visible)
             Assert.False(main.b_pobierz.Visible)
 
             Punch("N10 G00 X0" & vbLf)
             RaiseDataReceived(main.SerialPort1, 11)
             Assert.Equal("%N10 G00 X0" & vbLf, main.rtb_edytor.Text)
 
-            main.Button3.PerformClick()
+            main.b_zakoncz_pobieranie.PerformClick()
             Assert.False(main.SerialPort1.IsOpen)
-            Assert.False(main.Button3.Visible)
+            Assert.False(main.b_zakoncz_pobieranie.Visible)
             Assert.True(main.b_pobierz.Visible)
         End Using
     End Sub
