@@ -184,16 +184,13 @@ Public Class Form1
 
     Private Sub b_wlasne_wyslij_Click(sender As Object, e As EventArgs) Handles b_wlasne_wyslij.Click
 
-        Dim data As String = rtb_edytor.Text
         ' Write encodes with the port's Encoding, ASCII unless changed, so characters outside
         ' ASCII go out as '?'. Using b_format first removes them.
-        SerialPort1.Write(data)
+        SerialPort1.Write(rtb_edytor.Text)
 
     End Sub
     'Wysłanie przycisk
     Private Sub b_wyslij_Click(sender As Object, e As EventArgs) Handles b_wyslij.Click
-        Dim select1 As Integer
-        select1 = cb_specyfikacja.SelectedIndex
 
 
         ' With no selection, SelectedItem is Nothing, which VB compares equal to an empty string,
@@ -205,7 +202,7 @@ Public Class Form1
 
 
         ' Presets 2 to 6 share one case, as their settings are the same.
-        Select Case (select1)
+        Select Case cb_specyfikacja.SelectedIndex
             ' Each case hard-codes the line settings, and cb_port_wyslij.Text is the only user
             ' input.
             Case 0
@@ -220,12 +217,9 @@ Public Class Form1
 
                     'Wysylanie
 
-                    Dim data_out As String
-                    data_out = rtb_edytor.Text
-
                     ' Finally closes the port even when Write throws.
                     Try
-                        SerialPort1.Write(data_out)
+                        SerialPort1.Write(rtb_edytor.Text)
                         'Wysyłanie!
 
                     Finally
@@ -249,11 +243,8 @@ Public Class Form1
                     SerialPort1.Open()
                     'Wysylanie
 
-                    Dim data_out As String
-                    data_out = rtb_edytor.Text
-
                     Try
-                        SerialPort1.Write(data_out)
+                        SerialPort1.Write(rtb_edytor.Text)
                         'Wysyłanie!
 
                     Finally
@@ -274,11 +265,8 @@ Public Class Form1
                     SerialPort1.Open()
                     'Wysylanie
 
-                    Dim data_out As String
-                    data_out = rtb_edytor.Text
-
                     Try
-                        SerialPort1.Write(data_out)
+                        SerialPort1.Write(rtb_edytor.Text)
                         'Wysyłanie!
 
                     Finally
@@ -296,9 +284,6 @@ Public Class Form1
     'Pobieranie przycisk
     Private Sub b_pobierz_Click(sender As Object, e As EventArgs) Handles b_pobierz.Click
 
-        Dim select1 As Integer
-        select1 = cb_specyfikacja.SelectedIndex
-
 
         If cb_specyfikacja.SelectedItem = "" Then
             MsgBox("Wybierz specyfikacje")
@@ -307,7 +292,7 @@ Public Class Form1
 
 
         ' Each of the seven preset indexes has its own case here.
-        Select Case (select1)
+        Select Case cb_specyfikacja.SelectedIndex
 
             Case 0
                 Try
@@ -471,8 +456,7 @@ Public Class Form1
         ' Only ASCII letters, digits, CR, LF, space and - ; % ( ) . , / are kept; everything else
         ' is removed, including tabs, '=', '#' and non-ASCII letters. Example: "N10 G01 X#1=5"
         ' becomes "N10 G01 X15".
-        Dim SANITIZED As String = Regex.Replace(rtb_edytor.Text, "[^A-Za-z0-9" & vbCr & vbLf & "        \-;%" & "().,/]", "")
-        rtb_edytor.Text = SANITIZED
+        rtb_edytor.Text = Regex.Replace(rtb_edytor.Text, "[^A-Za-z0-9" & vbCr & vbLf & "        \-;%" & "().,/]", "")
     End Sub
 
     Private Sub b_copy_Click(sender As Object, e As EventArgs) Handles b_copy.Click
