@@ -305,8 +305,8 @@ Public Class Form1
                     ' The port is left open so DataReceived keeps appending to the editor until
                     ' b_zakoncz_pobieranie closes it.
                     SerialPort1.Open()
-                    ' b_zakoncz_pobieranie and b_pobierz share the same position, so swapping their visibility
-                    ' turns one slot into a start/stop toggle.
+                    ' b_zakoncz_pobieranie and b_pobierz share the same position, so swapping their
+                    ' visibility turns one slot into a start/stop toggle.
                     b_zakoncz_pobieranie.Visible = True
                     b_pobierz.Visible = False
 
